@@ -90,7 +90,6 @@ ByVal Direction As CryptoAction)
                     csCryptoStream = New CryptoStream(fsOutput, _
                        Rijndael.CreateEncryptor(bytKey, bytIV), _
                           CryptoStreamMode.Write)
-                    DeleteErrorFile()
                 Case CryptoAction.ActionDecrypt
                     csCryptoStream = New CryptoStream(fsOutput, _
                        Rijndael.CreateDecryptor(bytKey, bytIV), _

@@ -57,8 +57,9 @@ Module Module2
         Else
 
             'AddNewFile
+            Call GetVreme()
             savedata = ""
-            savedata = "demo-akaunt" + vbNewLine
+            savedata = "demo-akaunt.szp" + vbNewLine + UpdDate + vbNewLine + "-1"
             'FileWriteSave
             GetNameOpen = "demo-akaunt.szp"
             GetPassOpen = "password"
@@ -408,6 +409,15 @@ skip:
             t = t + 1
         Next
         cpu_sum = sum
+    End Function
+
+    Public Function GetWmiDeviceSingleValue(ByVal WmiClass As String, ByVal WmiProperty As String) As String
+        Dim value As String = ""
+        For Each instance As System.Management.ManagementObject In New System.Management.ManagementClass(WmiClass).GetInstances()
+            value = instance(WmiProperty).ToString
+            Exit For
+        Next
+        Return value
     End Function
 
     Public Function Stat() As Integer

@@ -1,0 +1,49 @@
+Public Class FormData
+
+#Region "[ Зареждане на записите ]"
+    Private Sub FormData_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        ' Проверка за регистрация: докато копието не е регистрирано, се отваря Form2.
+        Call Stat2()
+        Call CheckForszp()
+        Call OpenData()
+    End Sub
+
+    Private Sub ComboBox1_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ComboBox1.SelectedIndexChanged
+        Call PreviewData()
+    End Sub
+#End Region
+
+#Region "[ Бутони за записите ]"
+    Private Sub btnNew_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnNew.Click
+        FormNew.ShowDialog()
+    End Sub
+
+    Private Sub btnSave_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnSave.Click
+        ActionSave = "update"
+        ItemSave = ComboBox1.SelectedIndex
+        Call SaveDataPass()
+    End Sub
+
+    Private Sub btnDelete_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnDelete.Click
+        FormConfirmD.ShowDialog()
+    End Sub
+
+    Private Sub btnSort_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnSort.Click
+        FormSort.ShowDialog()
+        ' Новият ред се записва, за да остане и след ново влизане.
+        Call SaveDataPass()
+    End Sub
+
+    Private Sub btnPassChange_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnPassChange.Click
+        FormPassChange.ShowDialog()
+    End Sub
+#End Region
+
+#Region "[ Винаги отгоре ]"
+    Private Sub CheckBox1_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles CheckBox1.CheckedChanged
+        OnTop = CheckBox1.Checked
+        Me.TopMost = OnTop
+    End Sub
+#End Region
+
+End Class
