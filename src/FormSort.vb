@@ -10,41 +10,42 @@ Public Class FormSort
         FormData.ListBox4.SelectedIndex = ListBox1.SelectedIndex
         FormData.ListBox5.SelectedIndex = ListBox1.SelectedIndex
         FormData.ListBox6.SelectedIndex = ListBox1.SelectedIndex
+        FormData.ListBox7.SelectedIndex = ListBox1.SelectedIndex
 
         ClearData()
 
         If ListBox1.SelectedIndex > 0 Then
             Dim previous As Integer = ListBox1.SelectedIndex - 1
             ListBox1.Items.Insert(previous, ListBox1.SelectedItem)
-            ListBox1.Items.RemoveAt(ListBox1.SelectedIndex)
+            ListBox1.Items.RemoveAt(previous + 2)
             ListBox1.SelectedIndex = previous
 
             FormData.ComboBox1.Items.Insert(previous, FormData.ComboBox1.SelectedItem)
-            FormData.ComboBox1.Items.RemoveAt(FormData.ComboBox1.SelectedIndex)
+            FormData.ComboBox1.Items.RemoveAt(previous + 2)
             FormData.ComboBox1.SelectedIndex = previous
 
             FormData.ListBox2.Items.Insert(previous, FormData.ListBox2.SelectedItem)
-            FormData.ListBox2.Items.RemoveAt(FormData.ListBox2.SelectedIndex)
+            FormData.ListBox2.Items.RemoveAt(previous + 2)
             FormData.ListBox2.SelectedIndex = previous
 
             FormData.ListBox3.Items.Insert(previous, FormData.ListBox3.SelectedItem)
-            FormData.ListBox3.Items.RemoveAt(FormData.ListBox3.SelectedIndex)
+            FormData.ListBox3.Items.RemoveAt(previous + 2)
             FormData.ListBox3.SelectedIndex = previous
 
             FormData.ListBox4.Items.Insert(previous, FormData.ListBox4.SelectedItem)
-            FormData.ListBox4.Items.RemoveAt(FormData.ListBox4.SelectedIndex)
+            FormData.ListBox4.Items.RemoveAt(previous + 2)
             FormData.ListBox4.SelectedIndex = previous
 
             FormData.ListBox5.Items.Insert(previous, FormData.ListBox5.SelectedItem)
-            FormData.ListBox5.Items.RemoveAt(FormData.ListBox5.SelectedIndex)
+            FormData.ListBox5.Items.RemoveAt(previous + 2)
             FormData.ListBox5.SelectedIndex = previous
 
             FormData.ListBox6.Items.Insert(previous, FormData.ListBox6.SelectedItem)
-            FormData.ListBox6.Items.RemoveAt(FormData.ListBox6.SelectedIndex)
+            FormData.ListBox6.Items.RemoveAt(previous + 2)
             FormData.ListBox6.SelectedIndex = previous
 
             FormData.ListBox7.Items.Insert(previous, FormData.ListBox7.SelectedItem)
-            FormData.ListBox7.Items.RemoveAt(FormData.ListBox7.SelectedIndex)
+            FormData.ListBox7.Items.RemoveAt(previous + 2)
             FormData.ListBox7.SelectedIndex = previous
 
         End If
@@ -64,6 +65,7 @@ Public Class FormSort
         FormData.ListBox4.SelectedIndex = ListBox1.SelectedIndex
         FormData.ListBox5.SelectedIndex = ListBox1.SelectedIndex
         FormData.ListBox6.SelectedIndex = ListBox1.SelectedIndex
+        FormData.ListBox7.SelectedIndex = ListBox1.SelectedIndex
 
         ClearData()
 
