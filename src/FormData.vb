@@ -14,8 +14,10 @@ Public Class FormData
 #End Region
 
 #Region "[ Бутони за записите ]"
+    ' Затворен диалог само се скрива: освобождаваме го, за да не пази въведеното (и паролите) до следващия път.
     Private Sub btnNew_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnNew.Click
         FormNew.ShowDialog()
+        FormNew.Dispose()
     End Sub
 
     Private Sub btnSave_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnSave.Click
@@ -26,6 +28,7 @@ Public Class FormData
 
     Private Sub btnDelete_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnDelete.Click
         FormConfirmD.ShowDialog()
+        FormConfirmD.Dispose()
     End Sub
 
     Private Sub btnSort_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnSort.Click
@@ -36,6 +39,7 @@ Public Class FormData
 
     Private Sub btnPassChange_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnPassChange.Click
         FormPassChange.ShowDialog()
+        FormPassChange.Dispose()
     End Sub
 #End Region
 

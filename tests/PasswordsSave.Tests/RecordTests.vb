@@ -43,6 +43,7 @@ Public Class RecordTests
                 AddRecord(data, "Банка", "petar", "2", "", "", "", "")
                 For Each typed As String In {"wrong", "password"}
                     Answer(Of FormConfirmD)(Sub(confirm)
+                                                Assert.Equal("", confirm.TextBox1.Text)
                                                 confirm.TextBox1.Text = typed
                                                 confirm.Button2.PerformClick()
                                                 If confirm.Visible Then confirm.Button1.PerformClick()
