@@ -53,7 +53,7 @@ Public Class RecordTests
                 Assert.Contains("Въвели сте неправилна текуща парола на акаунт!", Messages)
                 data = Relogin(data, "password")
                 Assert.Equal({"Поща"}, data.ComboBox1.Items.Cast(Of String)())
-                Assert.Equal("Поща|ivan|1|||||", Shown(data) & "|")
+                Assert.Equal("Поща|ivan|1||||", Shown(data))
             End Sub)
     End Sub
 
