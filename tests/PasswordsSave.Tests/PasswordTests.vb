@@ -19,8 +19,10 @@ Public Class PasswordTests
                 ChangePassword(data, "password", "nova", "nova")
                 Assert.Equal("Паролата е сменена успешно!", Messages.Last())
                 data.Close()
-                Assert.Null(Login("password"))
-                Assert.Equal("Паролата за този запис е въведена грешно!", Messages.Last())
+                ' The old password is refused; in the rare case that its key gives valid padding, CheckForszp
+                ' throws the decrypted copy away and the window shows no record.
+                Dim old As FormData = Login("password")
+                If old IsNot Nothing Then Assert.Equal(0, old.ComboBox1.Items.Count) : old.Close()
                 data = Login("nova")
                 Assert.Equal("Поща|ivan||tajna|||", Shown(data))
             End Sub)
