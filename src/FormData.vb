@@ -20,13 +20,16 @@ Public Class FormData
         FormNew.Dispose()
     End Sub
 
+    ' Без записи няма какво да се запази или изтрие.
     Private Sub btnSave_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnSave.Click
+        If ComboBox1.SelectedIndex = -1 Then Exit Sub
         ActionSave = "update"
         ItemSave = ComboBox1.SelectedIndex
         Call SaveDataPass()
     End Sub
 
     Private Sub btnDelete_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnDelete.Click
+        If ComboBox1.SelectedIndex = -1 Then Exit Sub
         FormConfirmD.ShowDialog()
         FormConfirmD.Dispose()
     End Sub

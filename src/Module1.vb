@@ -110,8 +110,9 @@ ByVal Direction As CryptoAction)
 
         Catch When Err.Number = 53 'if file not found
         Catch ex As Exception
-            fsInput.Close()
-            fsOutput.Close()
+            ' On the first call a stream that failed to open is still Nothing.
+            If fsInput IsNot Nothing Then fsInput.Close()
+            If fsOutput IsNot Nothing Then fsOutput.Close()
             If Direction = CryptoAction.ActionDecrypt Then
                 DeleteErrorFile()
                 MsgBox("Паролата за този запис е въведена грешно!", MsgBoxStyle.Exclamation, Title:="Сейф за Пароли")

@@ -15,7 +15,13 @@ Public Class LoginTests
                 Messages.Clear()
                 Assert.Null(Login(""))
                 Assert.Null(Login("wrong"))
-                Assert.Equal({"Въведете парола!", "Паролата за този запис е въведена грешно!"}, Messages)
+                ' The first login after a start, while another program holds the vault open.
+                Module1.fsInput = Nothing
+                Module1.fsOutput = Nothing
+                Using held As New IO.FileStream("C:\PassSave\demo-akaunt.szp", IO.FileMode.Open, IO.FileAccess.Read, IO.FileShare.None)
+                    Assert.Null(Login("password"))
+                End Using
+                Assert.Equal({"Въведете парола!", "Паролата за този запис е въведена грешно!", "Паролата за този запис е въведена грешно!"}, Messages)
                 Dim data As FormData = Login("password")
                 Assert.Equal("Регистрация...", Messages.Last())
                 Assert.Equal(0, data.ComboBox1.Items.Count)

@@ -39,6 +39,13 @@ Public Class RecordTests
     Public Sub DeleteNeedsTheAccountPassword()
         Run(Sub()
                 Dim data As FormData = Login("password")
+                ' With no record, saving and deleting do nothing.
+                data.btnSave.PerformClick()
+                Answer(Of FormConfirmD)(Sub(confirm)
+                                            confirm.TextBox1.Text = "password"
+                                            confirm.Button2.PerformClick()
+                                        End Sub)
+                data.btnDelete.PerformClick()
                 AddRecord(data, "Поща", "ivan", "1", "", "", "", "")
                 AddRecord(data, "Банка", "petar", "2", "", "", "", "")
                 For Each typed As String In {"wrong", "password"}
