@@ -100,7 +100,7 @@ ByVal Direction As CryptoAction)
             While lngBytesProcessed < lngFileLength
                 intBytesInCurrentBlock = fsInput.Read(bytBuffer, 0, 4096)
                 csCryptoStream.Write(bytBuffer, 0, intBytesInCurrentBlock)
-                lngBytesProcessed = lngBytesProcessed + CLng(intBytesInCurrentBlock)
+                lngBytesProcessed = lngBytesProcessed + intBytesInCurrentBlock
             End While
 
 
@@ -157,10 +157,9 @@ ByVal Direction As CryptoAction)
 
     Public Function DeleteErrorFile() As Integer
         On Error Resume Next
-        Dim putka As String = "putka"
-        Dim readWrite As New StreamWriter("C:\PassSave\Temp\" & Module2.GetNameOpen)
-        readWrite.WriteLine(putka)
-        readWrite.Close()
+        Dim fstr As New StreamWriter("C:\PassSave\Temp\" & Module2.GetNameOpen)
+        fstr.WriteLine("putka")
+        fstr.Close()
         FormLogin.txtPassLogin.Text = ""
         If IO.File.Exists("C:\PassSave\Temp\" & Module2.GetNameOpen) = True Then
             My.Computer.FileSystem.DeleteFile("C:\PassSave\Temp\" & Module2.GetNameOpen)
