@@ -33,10 +33,10 @@ Module Module2
         On Error Resume Next
         FormLogin.ComboBox1.Items.Clear()
         Dim di As IO.DirectoryInfo
-        Dim daa As IO.FileInfo()
+        Dim files As IO.FileInfo()
 
         di = New IO.DirectoryInfo("C:\PassSave\")
-        daa = di.GetFiles("*.szp")
+        files = di.GetFiles("*.szp")
         FormLogin.ComboBox1.Items.Add("demo-akaunt.szp")
         Dim i As Integer
         Dim trimstr As String
@@ -49,10 +49,7 @@ Module Module2
     End Function
 
     Public Function AddNewUser() As Integer
-        Dim wq As Boolean
-
-        wq = File.Exists("C:\PassSave\demo-akaunt.szp")
-        If wq = True Then
+        If File.Exists("C:\PassSave\demo-akaunt.szp") = True Then
 
         Else
 
@@ -63,10 +60,10 @@ Module Module2
             'FileWriteSave
             GetNameOpen = "demo-akaunt.szp"
             GetPassOpen = "password"
-            Dim gstr As StreamWriter
-            gstr = New StreamWriter("C:\PassSave\Temp\demo-akaunt.szp")
-            gstr.WriteLine(savedata)
-            gstr.Close()
+            Dim fstr As StreamWriter
+            fstr = New StreamWriter("C:\PassSave\Temp\demo-akaunt.szp")
+            fstr.WriteLine(savedata)
+            fstr.Close()
             'FileEncryp
             Encryp()
             MsgBox("Паролата по подразбиране е:" + vbNewLine + "password" + vbNewLine + "След като се логнете, можете да зададете нова парола!", vbInformation, "Сейф За Пароли")
@@ -76,17 +73,15 @@ Module Module2
     Public Function OpenData() As Integer
         FormData.txtOpen.Text = ""
 
-        Dim basa As StreamReader
-        Dim checkstatus As Boolean
-        Dim pir As String
+        Dim reader As StreamReader
+        Dim firstLine As String
 
-        checkstatus = System.IO.File.Exists("C:\PassSave\Temp\" & GetNameOpen)
-        If checkstatus = True Then
-            basa = New StreamReader("C:\PassSave\Temp\" & GetNameOpen)
-            FormData.txtOpen.Text = basa.ReadToEnd
-            basa.Close()
+        If System.IO.File.Exists("C:\PassSave\Temp\" & GetNameOpen) = True Then
+            reader = New StreamReader("C:\PassSave\Temp\" & GetNameOpen)
+            FormData.txtOpen.Text = reader.ReadToEnd
+            reader.Close()
             FormData.txtOpen.Select(0, 0)
-            pir = FormData.txtOpen.Lines(0)
+            firstLine = FormData.txtOpen.Lines(0)
             DataRead()
             DeleteErrorFile()
         End If
@@ -108,29 +103,29 @@ Module Module2
         akauntname = FormData.txtOpen.Lines(0)
         elements = FormData.txtOpen.Lines(2)
         If akauntname = "demo-akaunt.szp" Then
-            Dim g, gg, ggg, gggg, ggggg, gggggg, ggggggg As Integer
+            Dim i As Integer
 
-            For g = 0 To elements
-                FormData.ComboBox1.Items.Add(FormData.txtOpen.Lines(3 + g))
-            Next g
-            For gg = 0 To elements
-                FormData.ListBox2.Items.Add(FormData.txtOpen.Lines(3 + (elements * 1) + 1 + gg))
-            Next gg
-            For ggg = 0 To elements
-                FormData.ListBox3.Items.Add(FormData.txtOpen.Lines(3 + (elements * 2) + 2 + ggg))
-            Next ggg
-            For gggg = 0 To elements
-                FormData.ListBox4.Items.Add(FormData.txtOpen.Lines(3 + (elements * 3) + 3 + gggg))
-            Next gggg
-            For ggggg = 0 To elements
-                FormData.ListBox5.Items.Add(FormData.txtOpen.Lines(3 + (elements * 4) + 4 + ggggg))
-            Next ggggg
-            For gggggg = 0 To elements
-                FormData.ListBox6.Items.Add(FormData.txtOpen.Lines(3 + (elements * 5) + 5 + gggggg))
-            Next gggggg
-            For ggggggg = 0 To elements
-                FormData.ListBox7.Items.Add(FormData.txtOpen.Lines(3 + (elements * 6) + 6 + ggggggg))
-            Next ggggggg
+            For i = 0 To elements
+                FormData.ComboBox1.Items.Add(FormData.txtOpen.Lines(3 + i))
+            Next i
+            For i = 0 To elements
+                FormData.ListBox2.Items.Add(FormData.txtOpen.Lines(3 + (elements * 1) + 1 + i))
+            Next i
+            For i = 0 To elements
+                FormData.ListBox3.Items.Add(FormData.txtOpen.Lines(3 + (elements * 2) + 2 + i))
+            Next i
+            For i = 0 To elements
+                FormData.ListBox4.Items.Add(FormData.txtOpen.Lines(3 + (elements * 3) + 3 + i))
+            Next i
+            For i = 0 To elements
+                FormData.ListBox5.Items.Add(FormData.txtOpen.Lines(3 + (elements * 4) + 4 + i))
+            Next i
+            For i = 0 To elements
+                FormData.ListBox6.Items.Add(FormData.txtOpen.Lines(3 + (elements * 5) + 5 + i))
+            Next i
+            For i = 0 To elements
+                FormData.ListBox7.Items.Add(FormData.txtOpen.Lines(3 + (elements * 6) + 6 + i))
+            Next i
             FormData.ComboBox1.SelectedIndex = 0
             If ActionSave = "update" Then
                 FormData.ComboBox1.SelectedIndex = ItemSave
@@ -284,15 +279,15 @@ skip:
         KIN = ""
 
         elements = FormData.ComboBox1.Items.Count - 1
-        Dim g As Integer
-        For g = 0 To elements
-            MainInfo = MainInfo & FormData.ComboBox1.Items(g) & vbCr & vbLf
-            UserName = UserName & FormData.ListBox2.Items(g) & vbCr & vbLf
-            Password = Password & FormData.ListBox3.Items(g) & vbCr & vbLf
-            WebUrl = WebUrl & FormData.ListBox4.Items(g) & vbCr & vbLf
-            SecretQ = SecretQ & FormData.ListBox5.Items(g) & vbCr & vbLf
-            SecretA = SecretA & FormData.ListBox6.Items(g) & vbCr & vbLf
-            KIN = KIN & FormData.ListBox7.Items(g) & vbCr & vbLf
+        Dim i As Integer
+        For i = 0 To elements
+            MainInfo = MainInfo & FormData.ComboBox1.Items(i) & vbCr & vbLf
+            UserName = UserName & FormData.ListBox2.Items(i) & vbCr & vbLf
+            Password = Password & FormData.ListBox3.Items(i) & vbCr & vbLf
+            WebUrl = WebUrl & FormData.ListBox4.Items(i) & vbCr & vbLf
+            SecretQ = SecretQ & FormData.ListBox5.Items(i) & vbCr & vbLf
+            SecretA = SecretA & FormData.ListBox6.Items(i) & vbCr & vbLf
+            KIN = KIN & FormData.ListBox7.Items(i) & vbCr & vbLf
         Next
         savedata = savedata + elements + vbNewLine
         savedata = savedata + MainInfo
@@ -349,18 +344,16 @@ skip:
     End Function
 
     Public Function CheckForszp() As Integer
-        Dim basa As StreamReader
-        Dim checkstatus As Boolean
-        Dim pir As String
+        Dim reader As StreamReader
+        Dim firstLine As String
 
-        checkstatus = System.IO.File.Exists("C:\PassSave\Temp\" & GetNameOpen)
-        If checkstatus = True Then
-            basa = New StreamReader("C:\PassSave\Temp\" & GetNameOpen)
-            FormData.txtOpen.Text = basa.ReadToEnd
-            basa.Close()
+        If System.IO.File.Exists("C:\PassSave\Temp\" & GetNameOpen) = True Then
+            reader = New StreamReader("C:\PassSave\Temp\" & GetNameOpen)
+            FormData.txtOpen.Text = reader.ReadToEnd
+            reader.Close()
             FormData.txtOpen.Select(0, 0)
-            pir = FormData.txtOpen.Lines(0)
-            If pir <> GetNameOpen Then
+            firstLine = FormData.txtOpen.Lines(0)
+            If firstLine <> GetNameOpen Then
                 DeleteErrorFile()
             End If
         End If
