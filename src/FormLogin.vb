@@ -13,12 +13,8 @@ Public Class FormLogin
 On Error Resume Next
         MsgBox("softwarevendor.example - Софтуерни продукти за всеки" & vbCrLf & "surveys.example - Всички анкети на едно място", MsgBoxStyle.Information, "Полезно")
         On Error Resume Next
-        Dim web As String
-        Dim web2 As String
-        web = "http://www.softwarevendor.example/"
-        web2 = "http://www.surveys.example/"
-        System.Diagnostics.Process.Start(web)
-        System.Diagnostics.Process.Start(web2)
+        System.Diagnostics.Process.Start("http://www.softwarevendor.example/")
+        System.Diagnostics.Process.Start("http://www.surveys.example/")
     End Sub
 #End Region
 
@@ -111,8 +107,8 @@ On Error Resume Next
 #Region "[ Бутон за показва на паролата ]"
     Private Sub CheckBox1_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles CheckBox1.CheckedChanged
         If CheckBox1.Checked = True Then
-            ' Chr(0) turns masking off.
-            txtPassLogin.PasswordChar = Chr(0)
+            ' NullChar turns masking off.
+            txtPassLogin.PasswordChar = ControlChars.NullChar
         End If
         If CheckBox1.Checked = False Then txtPassLogin.PasswordChar = "*"
     End Sub
@@ -120,9 +116,8 @@ On Error Resume Next
 
 #Region "[ Бутон за вход ]"
     Private Sub txtPassLogin_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles txtPassLogin.KeyPress
-        ' Key 13 is Enter. This repeats btnOpenUser_Click step for step, so a change to one must
-        ' go into the other.
-        If Asc(e.KeyChar) = 13 Then
+        ' This repeats btnOpenUser_Click step for step, so a change to one must go into the other.
+        If e.KeyChar = ControlChars.Cr Then
             '
 On Error Resume Next
             '
@@ -164,12 +159,8 @@ On Error Resume Next
 On Error Resume Next
         MsgBox("softwarevendor.example - Софтуерни продукти за всеки" & vbCrLf & "surveys.example - Всички анкети на едно място", MsgBoxStyle.Information, "Полезно")
         On Error Resume Next
-        Dim web As String
-        Dim web2 As String
-        web = "http://www.softwarevendor.example/"
-        web2 = "http://www.surveys.example/"
-        System.Diagnostics.Process.Start(web)
-        System.Diagnostics.Process.Start(web2)
+        System.Diagnostics.Process.Start("http://www.softwarevendor.example/")
+        System.Diagnostics.Process.Start("http://www.surveys.example/")
 
     End Sub
 #End Region
@@ -181,9 +172,7 @@ On Error Resume Next
     ''' </summary>
     Private Sub ToolStripStatusLabel2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripStatusLabel2.Click
         On Error Resume Next
-        Dim web As String
-        web = "http://www.surveys.example/"
-        System.Diagnostics.Process.Start(web)
+        System.Diagnostics.Process.Start("http://www.surveys.example/")
     End Sub
 
 #End Region
@@ -192,9 +181,7 @@ On Error Resume Next
 
     Private Sub ToolStripStatusLabel1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripStatusLabel1.Click
         On Error Resume Next
-        Dim web As String
-        web = "http://www.softwarevendor.example/"
-        System.Diagnostics.Process.Start(web)
+        System.Diagnostics.Process.Start("http://www.softwarevendor.example/")
     End Sub
 
 #End Region
